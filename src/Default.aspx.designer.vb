@@ -1,0 +1,2 @@
+Partial Public Class _Default
+End Class

@@ -1,0 +1,11 @@
+Partial Public Class _Default
+    Inherits System.Web.UI.Page
+
+    ''' <summary>
+    ''' Nothing runs on load; this page declares no server controls.
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+
+    End Sub
+
+End Class
