@@ -7,7 +7,7 @@ Imports Xunit
 Public Class SiteTests
     Private ReadOnly Client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False}) With {.BaseAddress = New Uri("http://127.0.0.1:8080/")}
     Private ReadOnly Photo As Byte() = {255, 216, 255, 224, 1, 2, 3}
-    Private Const Fields = "<td>Hatch</td><td>Red</td><td>Diesel</td><td>2019</td><td>2.0</td><td>Automatic</td><td>17</td>"
+    Private Const CarFields = "<td>Hatch</td><td>Red</td><td>Diesel</td><td>2019</td><td>2.0</td><td>Automatic</td><td>17</td>"
 
     Private Function GetPage(path As String) As String
         Return Client.GetStringAsync(path).Result
@@ -55,7 +55,7 @@ Public Class SiteTests
     <Fact>
     Public Sub AddedCarIsListedWithItsPhoto()
         Dim row = AddCar(Photo)
-        Assert.Contains(Fields, row)
+        Assert.Contains(CarFields, row)
         Assert.Equal("CarBluetooth", CheckedFlags(row))
         Assert.Equal(Photo, Client.GetByteArrayAsync(Picture(row)).Result)
     End Sub
@@ -63,7 +63,7 @@ Public Class SiteTests
     <Fact>
     Public Sub CarWithoutPhotoIsStillListedWithItsPicturePath()
         Dim row = AddCar(Nothing)
-        Assert.Contains(Fields, row)
+        Assert.Contains(CarFields, row)
         Assert.NotEmpty(Picture(row))
         Assert.Equal(HttpStatusCode.NotFound, Client.GetAsync(Picture(row)).Result.StatusCode)
     End Sub
