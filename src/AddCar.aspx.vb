@@ -54,13 +54,16 @@ Partial Public Class AddCar
         cmd.Parameters.AddWithValue("@f10", chkBoxNavigation.Checked)
         cmd.Parameters.AddWithValue("@f11", chkBoxSecurity.Checked)
         cmd.Parameters.AddWithValue("@f12", chkBoxSunroof.Checked)
-        ' Stored whether or not a file was uploaded.
-        cmd.Parameters.AddWithValue("@f13", "Images/" + imageFilename)
+        ' Left empty when no file was uploaded.
+        cmd.Parameters.AddWithValue("@f13", If(txtImage.HasFile, "Images/" + imageFilename, DBNull.Value))
 
         'Open connection & execute 
         con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
 
         'redirect to the car list
         Response.Redirect("list.aspx")

@@ -1,4 +1,3 @@
-Imports System.Net
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
 Imports Xunit
@@ -61,11 +60,10 @@ Public Class SiteTests
     End Sub
 
     <Fact>
-    Public Sub CarWithoutPhotoIsStillListedWithItsPicturePath()
+    Public Sub CarWithoutPhotoIsListedWithNoPicturePath()
         Dim row = AddCar(Nothing)
         Assert.Contains(CarFields, row)
-        Assert.NotEmpty(Picture(row))
-        Assert.Equal(HttpStatusCode.NotFound, Client.GetAsync(Picture(row)).Result.StatusCode)
+        Assert.Empty(Picture(row))
     End Sub
 
     <Fact>
