@@ -40,9 +40,9 @@ Partial Public Class AddCar
         cmd = New OleDbCommand(sql, con)
 
         'Insert form data into the command
-        cmd.Parameters.AddWithValue("@f1", txtCarModel.Text)
         ' OLE DB ignores parameter names and binds by position, so these calls must stay in the
         ' same order as the VALUES list.
+        cmd.Parameters.AddWithValue("@f1", txtCarModel.Text)
         cmd.Parameters.AddWithValue("@f2", txtType.Text)
         cmd.Parameters.AddWithValue("@f3", txtColour.Text)
         cmd.Parameters.AddWithValue("@f4", dropdownFuel.SelectedValue)
