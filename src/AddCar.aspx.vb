@@ -18,10 +18,9 @@ Partial Public Class AddCar
         Dim sql As String
 
         'unique file name for image
-        Dim imageGuid As Guid = Guid.NewGuid()
         ' A new GUID per request keeps uploads from overwriting each other; the extension is .jpg
         ' whatever the uploaded file's type.
-        Dim imageFilename As String = imageGuid.ToString + ".jpg"
+        Dim imageFilename As String = Guid.NewGuid().ToString + ".jpg"
 
         'Saving image to file
         If txtImage.HasFile Then
