@@ -1,9 +1,9 @@
+''' <summary>
+''' ASP.NET wires these handlers up by name, so renaming one stops it firing.
+''' </summary>
 Public Class Global_asax
     Inherits System.Web.HttpApplication
 
-    ''' <summary>
-    ''' ASP.NET wires these handlers up by name, so renaming one stops it firing.
-    ''' </summary>
     Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
         ' Fires when the application is started
     End Sub
